@@ -1,0 +1,37 @@
+Imports System.Security.AccessControl
+Imports System.IO
+Imports Microsoft.Win32
+
+Public Class Form1
+
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        Try
+            Dim adp As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+            Dim desktop As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
+            Dim sm As String = Environment.GetFolderPath(Environment.SpecialFolder.StartMenu)
+
+            ' Throws if the folder is missing; every later step is then skipped and the catch
+            ' reports the product as already uninstalled.
+            My.Computer.FileSystem.DeleteDirectory(adp & "/IxviNia.com/IxviNia OverText 2022/", FileIO.DeleteDirectoryOption.DeleteAllContents)
+            ' Throws if the key is missing or has subkeys, or without write access to
+            ' LocalMachine, after the folder is already deleted.
+            My.Computer.Registry.LocalMachine.DeleteSubKey("Software" & "\" & "Microsoft" & "\" & "Windows" & "\" & "CurrentVersion" & "\" & "Uninstall" & "\" & "OverText2022")
+            ' Missing shortcuts are skipped, not errors.
+            If File.Exists(desktop & "/IxviNia OverText 2022" & ".lnk") Then
+                File.Delete(desktop & "/IxviNia OverText 2022" & ".lnk")
+            End If
+            If File.Exists(sm & "/IxviNia OverText 2022" & ".lnk") Then
+                File.Delete(sm & "/IxviNia OverText 2022" & ".lnk")
+            End If
+            MessageBox.Show("IxviNia OverText 2022 has successfully been uninstalled.", "IxviNia OverText 2022 Setup", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End
+        Catch ex As Exception
+            MessageBox.Show("IxviNia OverText 2022 has already been uninstalled. If not, reinstall it and try again. Error code : 112", "IxviNia OverText 2022 Setup", MessageBoxButtons.OK, MessageBoxIcon.Stop)
+            End
+        End Try
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        End
+    End Sub
+End Class
