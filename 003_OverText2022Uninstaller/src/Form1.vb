@@ -148,17 +148,17 @@ Public Class Form1
         If System.IO.File.Exists(DesktopDir & "/IxviNia OverText 2022.lnk") = True Then
             IO.File.Delete(DesktopDir & "/IxviNia OverText 2022.lnk")
             If StatusTextBox.Text <> "" Then
-                StatusTextBox.AppendText(System.Environment.NewLine & "No shortcut was found on the Desktop.")
+                StatusTextBox.AppendText(System.Environment.NewLine & "Removed the shortcut on the Desktop.")
             Else
-                StatusTextBox.Text = "No shortcut was found on the Desktop."
+                StatusTextBox.Text = "Removed the shortcut on the Desktop."
             End If
         End If
         If System.IO.File.Exists(StartMenDir & "/IxviNia OverText 2022.lnk") = True Then
             IO.File.Delete(StartMenDir & "/IxviNia OverText 2022.lnk")
             If StatusTextBox.Text <> "" Then
-                StatusTextBox.AppendText(System.Environment.NewLine & "No shortcut was found in the Start Menu.")
+                StatusTextBox.AppendText(System.Environment.NewLine & "Removed the shortcut in the Start Menu.")
             Else
-                StatusTextBox.Text = "No shortcut was found in the Start Menu."
+                StatusTextBox.Text = "Removed the shortcut in the Start Menu."
             End If
         End If
         UninstallProgressBar.Value = 100
@@ -166,6 +166,9 @@ Public Class Form1
         MessageBox.Show("Setup has finished uninstalling IxviNia OverText 2022 from your computer.", "IxviNia OverText 2022 Setup", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End
 End Sub
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        End
+    End Sub
     ''' <summary>
     ''' Sleeps in 10 ms slices while pumping messages, so the form stays responsive. The loop bound
     ''' is inclusive, so 2 seconds runs 201 slices, about 2.01 s.
