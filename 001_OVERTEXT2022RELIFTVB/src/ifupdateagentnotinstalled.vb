@@ -6,7 +6,7 @@ Public Class ifupdateagentnotinstalled
 
     Private Sub CrystalClearButton1_Click(sender As Object, e As EventArgs) Handles CrystalClearButton1.Click
         Me.Hide()
-        ifupdateagentinstalled2.Show()
+        checkupd.Show()
     End Sub
 
     Private Sub UpdateCountTimer_Tick(sender As Object, e As EventArgs) Handles UpdateCountTimer.Tick

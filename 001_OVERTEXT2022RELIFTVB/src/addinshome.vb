@@ -1,0 +1,3 @@
+Public Class addinshome
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class dlupd
+    Inherits System.Windows.Forms.Form
+End Class

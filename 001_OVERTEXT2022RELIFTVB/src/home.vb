@@ -1,0 +1,3 @@
+Public Class home
+    Inherits System.Windows.Forms.Form
+End Class
