@@ -58,16 +58,22 @@ Public Module Desktop
 
     ''' <summary>
     ''' Waits for a window with this title that is not among those already seen (a form, or a
-    ''' message in front of it), then presses the keys in it. Returns the windows seen now.
+    ''' message in front of it), and returns the windows seen now.
     ''' </summary>
-    Public Function Press(title As String, keys As String, Optional seen As String() = Nothing) As String()
+    Public Function WaitFor(title As String, Optional seen As String() = Nothing) As String()
         Dim now As String() = {}
         WaitUntil(Function()
                       now = Windows(title)
                       Return now.Except(If(seen, {})).Any()
                   End Function)
         Thread.Sleep(1500)
-        Xdotool("key " & keys)
+        Return now
+    End Function
+
+    ''' <summary>Waits as WaitFor does, then runs the xdotool command ("key Return") in that window.</summary>
+    Public Function Press(title As String, command As String, Optional seen As String() = Nothing) As String()
+        Dim now = WaitFor(title, seen)
+        Xdotool(command)
         Return now
     End Function
 End Module

@@ -1,19 +1,12 @@
 Imports System.Reflection
 Imports System.Threading
-Imports OVERTEXT_2022_RELIFT_VB
 
 ''' <summary>
 ''' Runs the editor's own forms in this process, as the program does: one UI thread with a
-''' message loop, the forms' default instances, and events raised the way the controls raise them.
+''' message loop, and the forms' default instances.
 ''' </summary>
 Friend Module Editor
     Private ReadOnly Marshal As Control = StartUi()
-
-    Public ReadOnly Property Forms As Global.OVERTEXT_2022_RELIFT_VB.My.MyProject.MyForms
-        Get
-            Return Global.OVERTEXT_2022_RELIFT_VB.My.MyProject.Forms
-        End Get
-    End Property
 
     Private Function StartUi() As Control
         Dim ready As New ManualResetEvent(False)
@@ -41,30 +34,37 @@ Friend Module Editor
     End Function
 
     ''' <summary>
-    ''' Starts the action on the UI thread, answers the window it opens with the keys (typing the
-    ''' text first, when given), and waits for the action to end.
+    ''' Starts the action on the UI thread; for each answer (xdotool commands, a line each), waits for a new window with
+    ''' the title (a message or a dialog), notes its message text (Nothing for a dialog) and runs
+    ''' the command in it; then waits for the action to end and returns the texts.
     ''' </summary>
-    Public Sub Answer(action As Action, title As String, keys As String, Optional text As String = Nothing)
+    Public Function Answer(action As Action, title As String, ParamArray commands As String()) As List(Of String)
+        Dim messages As New List(Of String)
         Dim seen = Windows(title)
         Dim running = Marshal.BeginInvoke(action)
-        If text Is Nothing Then
-            Press(title, keys, seen)
-        Else
-            Press(title, "ctrl+a", seen)
-            Xdotool("type --delay 20 """ & text & """")
-            Xdotool("key " & keys)
-        End If
+        For Each keys In commands
+            seen = WaitFor(title, seen)
+            messages.Add(Ui(AddressOf Message))
+            For Each part In keys.Split(ControlChars.Lf)
+                Xdotool(part)
+            Next
+        Next
+        If Not running.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException()
         Marshal.EndInvoke(running)
-    End Sub
+        Return messages
+    End Function
 
-    ''' <summary>Raises an event as the control itself does, through its protected On method.</summary>
-    Public Sub Raise(control As Object, method As String, e As EventArgs)
-        control.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {e})
-    End Sub
+    ''' <summary>The text of the message box in front, read from Mono's message box form.</summary>
+    Private Function Message() As String
+        Dim box = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+        If box Is Nothing Then Return Nothing
+        Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+    End Function
 
-    Public Sub Click(link As LinkLabel)
-        Raise(link, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(link.Links(0)))
-    End Sub
+    ''' <summary>Types a file's path into the file dialog in front and confirms it.</summary>
+    Public Function FileName(path As String) As String
+        Return "key ctrl+a" & vbLf & "type --delay 20 """ & path & """" & vbLf & "key Return"
+    End Function
 
     ''' <summary>Closes every open window, so that the next test starts with new default instances.</summary>
     Public Sub CloseAll()

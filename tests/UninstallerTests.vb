@@ -47,7 +47,7 @@ Public Class UninstallerTests
     ''' <summary>Clicks Uninstall, answers the message that follows and returns once the program ended.</summary>
     Private Shared Sub Uninstall(part As String, home As String)
         Using p = Start(Uninstaller(part), home)
-            Press(Title, "Return", Press(Title, "Return"))
+            Press(Title, "key Return", Press(Title, "key Return"))
             WaitUntil(Function() p.HasExited)
         End Using
     End Sub
@@ -75,7 +75,7 @@ Public Class UninstallerTests
     Public Sub CancelEndsTheProgram(part As String)
         Dim home = Installed()
         Using p = Start(Uninstaller(part), home)
-            Press(Title, "Tab Return")
+            Press(Title, "key Tab Return")
             WaitUntil(Function() p.HasExited)
         End Using
         Assert.True(Directory.Exists(ProgramFolder(home)))
