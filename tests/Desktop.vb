@@ -15,10 +15,10 @@ Public Module Desktop
         Return dir
     End Function
 
-    ''' <summary>The built program of a part, in the configuration these tests were built in.</summary>
-    Public Function Program(part As String, exe As String) As String
+    ''' <summary>The built program of a project folder, in the configuration these tests were built in.</summary>
+    Public Function Program(project As String, exe As String) As String
         Dim config = New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory).Parent.Name
-        Return Path.Combine(Root, part, "src", "bin", config, "net48", exe)
+        Return Path.Combine(Root, project, "bin", config, "net48", exe)
     End Function
 
     ''' <summary>A new, empty home folder with a Desktop.</summary>

@@ -34,32 +34,54 @@ Friend Module Editor
     End Function
 
     ''' <summary>
-    ''' Starts the action on the UI thread; for each answer (xdotool commands, a line each), waits for a new window with
-    ''' the title (a message or a dialog), notes its message text (Nothing for a dialog) and runs
-    ''' the command in it; then waits for the action to end and returns the texts.
+    ''' Starts the action on the UI thread; for each answer (xdotool commands, a line each), waits
+    ''' for a new window with the title (a dialog) and runs the commands in it; then waits for the
+    ''' action to end.
     ''' </summary>
-    Public Function Answer(action As Action, title As String, ParamArray commands As String()) As List(Of String)
-        Dim messages As New List(Of String)
+    Public Sub Answer(action As Action, title As String, ParamArray commands As String())
         Dim seen = Windows(title)
         Dim running = Marshal.BeginInvoke(action)
         For Each keys In commands
             seen = WaitFor(title, seen)
-            messages.Add(Ui(AddressOf Message))
             For Each part In keys.Split(ControlChars.Lf)
                 Xdotool(part)
             Next
         Next
-        If Not running.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException()
-        Marshal.EndInvoke(running)
-        Return messages
+        Finish(running)
+    End Sub
+
+    ''' <summary>
+    ''' Starts the action on the UI thread, answers each message box that it shows, in turn, with
+    ''' the xdotool command, and returns the messages' texts once the action has ended.
+    ''' </summary>
+    Public Function Messages(action As Action, ParamArray commands As String()) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim answered As Form = Nothing
+        Dim running = Marshal.BeginInvoke(action)
+        For Each keys In commands
+            Dim box As Form = Nothing
+            WaitUntil(Function()
+                          box = Ui(AddressOf MessageBox)
+                          Return box IsNot Nothing AndAlso box IsNot answered
+                      End Function)
+            answered = box
+            Thread.Sleep(1500)
+            texts.Add(Ui(Function() CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))))
+            Xdotool(keys)
+        Next
+        Finish(running)
+        Return texts
     End Function
 
-    ''' <summary>The text of the message box in front, read from Mono's message box form.</summary>
-    Private Function Message() As String
-        Dim box = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
-        If box Is Nothing Then Return Nothing
-        Return CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+    ''' <summary>The message box in front: Mono's message box form, which holds its text.</summary>
+    Private Function MessageBox() As Form
+        Return Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
     End Function
+
+    Private Sub Finish(running As IAsyncResult)
+        If Not running.AsyncWaitHandle.WaitOne(TimeSpan.FromSeconds(60)) Then Throw New TimeoutException()
+        Marshal.EndInvoke(running)
+    End Sub
 
     ''' <summary>Types a file's path into the file dialog in front and confirms it.</summary>
     Public Function FileName(path As String) As String

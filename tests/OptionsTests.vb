@@ -54,15 +54,15 @@ Public Class OptionsTests
         Const Run = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
         Dim toggle As Action = Sub() Raise(Forms.options.CrystalClearButton3, "OnClick")
         Registry.LocalMachine.DeleteSubKeyTree(Run, False)
-        Assert.Equal("You've not ran OverText as administrator.", Answer(toggle, Title, "key Return", "key Return")(1))
+        Assert.Equal("You've not ran OverText as administrator.", Messages(toggle, "key Return", "key Return")(1))
         Assert.False(Settings.StartOnBoot)
         Registry.LocalMachine.CreateSubKey(Run).Close()
-        Assert.Equal("This program will now launch on boot.", Answer(toggle, Title, "key Return", "key Return")(1))
+        Assert.Equal("This program will now launch on boot.", Messages(toggle, "key Return", "key Return")(1))
         Assert.True(Settings.StartOnBoot)
         Using key = Registry.LocalMachine.OpenSubKey(Run)
             Assert.Equal(Application.ExecutablePath, key.GetValue(Application.ProductName))
         End Using
-        Assert.Equal("This program will no longer launch on boot.", Answer(toggle, Title, "key Return", "key Return")(1))
+        Assert.Equal("This program will no longer launch on boot.", Messages(toggle, "key Return", "key Return")(1))
         Assert.False(Settings.StartOnBoot)
         Using key = Registry.LocalMachine.OpenSubKey(Run)
             Assert.Null(key.GetValue(Application.ProductName))
@@ -87,17 +87,17 @@ Public Class OptionsTests
 
     <Fact>
     Public Sub BuildNumberPathAndHelpLinksAnswerWithTheirMessages()
-        Dim messages = {
-            Answer(Sub() Raise(Forms.options.CrystalClearButton2, "OnClick"), Title, "key Return"),
-            Answer(Sub() Raise(Forms.options.CrystalClearButton6, "OnClick"), Title, "key Return"),
-            Answer(Sub() Click(Forms.options.LinkLabel5), Title, "key Return"),
-            Answer(Sub() Click(Forms.options.LinkLabel2), Title, "key Return"),
-            Answer(Sub() Click(Forms.options.LinkLabel4), Title, "key Return")}.Select(Function(m) m.Single())
+        Dim shown = {
+            Messages(Sub() Raise(Forms.options.CrystalClearButton2, "OnClick"), "key Return"),
+            Messages(Sub() Raise(Forms.options.CrystalClearButton6, "OnClick"), "key Return"),
+            Messages(Sub() Click(Forms.options.LinkLabel5), "key Return"),
+            Messages(Sub() Click(Forms.options.LinkLabel2), "key Return"),
+            Messages(Sub() Click(Forms.options.LinkLabel4), "key Return")}.Select(Function(m) m.Single())
         Assert.Equal({"IxviNia OverText 2022 Build " & Application.ProductVersion & " - SP1",
                       "IxviNia OverText 2022 Installation Path: " & Application.StartupPath,
                       "The changes are saved automatically, you don't have to manually save them.",
                       "CopperCart Update is the Update service provided to you by softwarevendor.example to update OverText.",
-                      "OverSuite Online is the OverSuite website, which gives you help, support and additional downloads for OverSuite."}, messages)
+                      "OverSuite Online is the OverSuite website, which gives you help, support and additional downloads for OverSuite."}, shown)
     End Sub
 
     <Fact>

@@ -7,7 +7,7 @@ Public Class UninstallerTests
     Private Shared ReadOnly Classes As String() = {".ovtxt", ".rtf", "OverTextDocumentRTF", "OverTextDocument"}
 
     Private Shared Function Uninstaller(part As String) As String
-        Return Program(part & "_OverText2022Uninstaller", "OverText2022Uninstaller.exe")
+        Return Program(part & "_OverText2022Uninstaller/src", "OverText2022Uninstaller.exe")
     End Function
 
     Private Shared Function ProgramFolder(home As String) As String
