@@ -100,6 +100,19 @@ Public Class OptionsTests
                       "OverSuite Online is the OverSuite website, which gives you help, support and additional downloads for OverSuite."}, shown)
     End Sub
 
+
+    <Fact>
+    Public Sub ButtonsThatNeedAdministratorHaveRedText()
+        Dim redPixels = Ui(Function() {Forms.options.CrystalClearButton1, Forms.options.CrystalClearButton3, Forms.options.CrystalClearButton5}.Select(
+                                Function(button)
+                                    Using picture As New Bitmap(button.Width, button.Height)
+                                        button.DrawToBitmap(picture, New Rectangle(0, 0, button.Width, button.Height))
+                                        Return Enumerable.Range(0, picture.Width * picture.Height).Count(Function(i) picture.GetPixel(i Mod picture.Width, i \ picture.Width).ToArgb() = Color.Red.ToArgb())
+                                    End Using
+                                End Function).ToList())
+        Assert.Equal(0, redPixels(0))
+        Assert.All(redPixels.Skip(1), Sub(count) Assert.True(count > 0))
+    End Sub
     <Fact>
     Public Sub HoveringAButtonDescribesIt()
         Dim descriptions = Ui(Function() {Forms.options.CrystalClearButton1, Forms.options.CrystalClearButton2, Forms.options.CrystalClearButton3, Forms.options.CrystalClearButton4,
