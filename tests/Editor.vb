@@ -34,18 +34,15 @@ Friend Module Editor
     End Function
 
     ''' <summary>
-    ''' Starts the action on the UI thread; for each answer (xdotool commands, a line each), waits
-    ''' for a new window with the title (a dialog) and runs the commands in it; then waits for the
-    ''' action to end.
+    ''' Starts the action on the UI thread, waits for the new window with the title that it opens (a
+    ''' dialog), runs the answer in it (xdotool commands, a line each) and waits for the action to end.
     ''' </summary>
-    Public Sub Answer(action As Action, title As String, ParamArray commands As String())
+    Public Sub Answer(action As Action, title As String, answer As String)
         Dim seen = Windows(title)
         Dim running = Marshal.BeginInvoke(action)
-        For Each keys In commands
-            seen = WaitFor(title, seen)
-            For Each part In keys.Split(ControlChars.Lf)
-                Xdotool(part)
-            Next
+        WaitFor(title, seen)
+        For Each part In answer.Split(ControlChars.Lf)
+            Xdotool(part)
         Next
         Finish(running)
     End Sub
