@@ -71,7 +71,7 @@ Friend Module Editor
     End Function
 
     ''' <summary>The message box in front: Mono's message box form, which holds its text.</summary>
-    Private Function MessageBox() As Form
+    Public Function MessageBox() As Form
         Return Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm")
     End Function
 

@@ -1,4 +1,6 @@
 Imports System.Net.Sockets
+Imports System.Threading
+Imports System.Threading.Tasks
 
 ''' <summary>
 ''' The update-server stand-in (stubs/UpdateServer), serving a new folder while the tests of a
@@ -81,6 +83,21 @@ Public Class UpdateTests
             File.Delete(Copy)
             Ui(Sub() Forms.checkupd.Show())
         Next
+    End Sub
+
+    <Fact>
+    Public Sub CancelStopsTheCheckAndTheNextCheckRuns()
+        Server.Serve(Latest, "True 2023.1.0")
+        Server.Serve("content/updates/ovprod/ovtxt/2022/latest/ovtxt_2022_run.exe", "new build")
+        Dim checking = Task.Run(Sub() Ui(Sub() Forms.checkupd.Button1.PerformClick()))
+        WaitUntil(Function() Ui(Function() Forms.loadingcu.Visible))
+        Ui(Sub() Raise(Forms.loadingcu.Button1, "OnClick"))
+        Assert.True(checking.Wait(TimeSpan.FromSeconds(60)))
+        Thread.Sleep(8000)
+        Assert.Null(Ui(AddressOf Editor.MessageBox))
+        Assert.False(File.Exists(Path.Combine(Application.StartupPath, "updates", "dl", "ovtxt_2022_run.exe")))
+        Assert.False(File.Exists(Copy))
+        Assert.Equal("An update is available for OverText. Click OK to download it.", Check())
     End Sub
 
     <Fact>

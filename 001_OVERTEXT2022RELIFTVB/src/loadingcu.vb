@@ -64,6 +64,7 @@ Public Class loadingcu
     End Sub
 
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
+        Timer1.Stop()
         Me.Close()
     End Sub
 End Class
