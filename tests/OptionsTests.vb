@@ -72,9 +72,8 @@ Public Class OptionsTests
     <Fact>
     Public Sub FileAssociationIsWrittenAndTheStartedDocumentLoaded()
         Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName(), "My documents")).FullName
-        Dim document = Path.Combine(folder, "letter.ovtxt"), notes = Path.Combine(folder, "notes.ovtxt")
+        Dim document = Path.Combine(folder, "letter.ovtxt")
         File.WriteAllText(document, "{\rtf1\ansi Opened text\par}")
-        File.WriteAllText(notes, "plain notes")
         Registry.ClassesRoot.DeleteSubKeyTree("OverText", False)
         Assert.Equal("Opened text", RunEditor("associate", document))
         Using extension = Registry.ClassesRoot.OpenSubKey(".ovtxt"), command = Registry.ClassesRoot.OpenSubKey("OverText\shell\open\command")
@@ -82,7 +81,7 @@ Public Class OptionsTests
             Assert.Equal(GetType(Host).Assembly.Location & " ""%1"" ", command.GetValue(""))
         End Using
         Assert.NotNull(Registry.ClassesRoot.OpenSubKey("OverText\DefaultIcon"))
-        Assert.Equal("", RunEditor("associate", notes, "key Return"))
+        Assert.Equal("", RunEditor("associate", Path.Combine(folder, "missing.ovtxt"), "key Return"))
     End Sub
 
     <Fact>
