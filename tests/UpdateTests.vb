@@ -43,8 +43,10 @@ Public Class UpdateTests
     Implements IClassFixture(Of UpdateServer), IDisposable
 
     Private Const Latest = "content/updates/setsearch/ovtxt2022latest.txt"
+    Private Const Build = "content/updates/ovprod/ovtxt/2022/latest/ovtxt_2022_run.exe"
     Private ReadOnly Server As UpdateServer
     Private ReadOnly Copy As String = Path.Combine(Application.StartupPath, "ovtxt_2022_run.exe")
+    Private ReadOnly Download As String = Path.Combine(Application.StartupPath, "updates", "dl", "ovtxt_2022_run.exe")
 
     Public Sub New(server As UpdateServer)
         Me.Server = server
@@ -73,11 +75,11 @@ Public Class UpdateTests
     <Fact>
     Public Sub AnotherVersionIsDownloadedAndCopiedBesideTheEditorAtEachOpening()
         Server.Serve(Latest, "True 2023.1.0")
-        Server.Serve("content/updates/ovprod/ovtxt/2022/latest/ovtxt_2022_run.exe", "new build")
+        Server.Serve(Build, "new build")
         For opening = 1 To 2
             Dim window = Ui(Function() Forms.checkupd)
             Assert.Equal("An update is available for OverText. Click OK to download it.", Check())
-            Assert.Equal("new build", File.ReadAllText(Path.Combine(Application.StartupPath, "updates", "dl", "ovtxt_2022_run.exe")))
+            Assert.Equal("new build", File.ReadAllText(Download))
             Assert.Equal("new build", File.ReadAllText(Copy))
             Assert.True(window.IsDisposed)
             File.Delete(Copy)
@@ -88,14 +90,14 @@ Public Class UpdateTests
     <Fact>
     Public Sub CancelStopsTheCheckAndTheNextCheckRuns()
         Server.Serve(Latest, "True 2023.1.0")
-        Server.Serve("content/updates/ovprod/ovtxt/2022/latest/ovtxt_2022_run.exe", "new build")
+        Server.Serve(Build, "new build")
         Dim checking = Task.Run(Sub() Ui(Sub() Forms.checkupd.Button1.PerformClick()))
         WaitUntil(Function() Ui(Function() Forms.loadingcu.Visible))
         Ui(Sub() Raise(Forms.loadingcu.Button1, "OnClick"))
         Assert.True(checking.Wait(TimeSpan.FromSeconds(60)))
         Thread.Sleep(8000)
         Assert.Null(Ui(AddressOf Editor.MessageBox))
-        Assert.False(File.Exists(Path.Combine(Application.StartupPath, "updates", "dl", "ovtxt_2022_run.exe")))
+        Assert.False(File.Exists(Download))
         Assert.False(File.Exists(Copy))
         Assert.Equal("An update is available for OverText. Click OK to download it.", Check())
     End Sub
