@@ -9,7 +9,12 @@ Public Class Form1
                 System.IO.Directory.CreateDirectory(Application.StartupPath & "/autoupdate/dl")
             End If
             If Not System.IO.File.Exists(Application.StartupPath & "/autoupdate/dl/ovtxt_2022_run.exe") Then
-                My.Computer.Network.DownloadFile("http://download.fabrikam.example/content/updates/download/cabpools/ovtxt_2022_run.exe", Application.StartupPath & "/autoupdate/dl/ovtxt_2022_run.exe")
+                Try
+                    My.Computer.Network.DownloadFile("https://download.fabrikam.example/content/updates/download/cabpools/ovtxt_2022_run.exe", Application.StartupPath & "/autoupdate/dl/ovtxt_2022_run.exe")
+                Catch ex As Net.WebException
+                    ' No build to be had: the run file stays as it is.
+                    End
+                End Try
                 If Not System.IO.File.Exists(Application.StartupPath & "/ovtxt_2022_run.exe") Then
                     System.IO.File.Copy(Application.StartupPath & "/autoupdate/dl/ovtxt_2022_run.exe", Application.StartupPath & "/ovtxt_2022_run.exe")
                     System.IO.File.Delete(Application.StartupPath & "/autoupdate/dl/ovtxt_2022_run.exe")
@@ -21,7 +26,12 @@ Public Class Form1
 
             Else
                 System.IO.File.Delete(Application.StartupPath & "/autoupdate/dl/ovtxt_2022_run.exe")
-                My.Computer.Network.DownloadFile("http://download.fabrikam.example/content/updates/download/cabpools/ovtxt_2022_run.exe", Application.StartupPath & "/autoupdate/dl/ovtxt_2022_run.exe")
+                Try
+                    My.Computer.Network.DownloadFile("https://download.fabrikam.example/content/updates/download/cabpools/ovtxt_2022_run.exe", Application.StartupPath & "/autoupdate/dl/ovtxt_2022_run.exe")
+                Catch ex As Net.WebException
+                    ' No build to be had: the run file stays as it is.
+                    End
+                End Try
                 If Not System.IO.File.Exists(Application.StartupPath & "/ovtxt_2022_run.exe") Then
                     System.IO.File.Copy(Application.StartupPath & "/autoupdate/dl/ovtxt_2022_run.exe", Application.StartupPath & "/ovtxt_2022_run.exe")
                     System.IO.File.Delete(Application.StartupPath & "/autoupdate/dl/ovtxt_2022_run.exe")

@@ -6,9 +6,9 @@ Imports System.Threading
 
 ''' <summary>
 ''' Stand-in for the update servers that the editor (001) and the updater (002) fetch from: serves
-''' the files of a folder, by the request's path, over HTTP on 127.0.0.1:80 and HTTPS on
-''' 127.0.0.1:443; any other path gets 404. Usage: UpdateServer.exe FOLDER CERTIFICATE.pfx, with
-''' the host names and the certificate set up by setup-update-server.sh beside this folder.
+''' the files of a folder, by the request's path, over HTTPS on 127.0.0.1:443; any other path
+''' gets 404. Usage: UpdateServer.exe FOLDER CERTIFICATE.pfx, with the host names and the
+''' certificate set up by setup-update-server.sh beside this folder.
 ''' </summary>
 Module UpdateServer
     Private Folder As String
@@ -16,9 +16,7 @@ Module UpdateServer
     Sub Main(args As String())
         Folder = Path.GetFullPath(args(0))
         Dim certificate As New X509Certificate2(args(1), "")
-        Dim https As New Thread(Sub() Listen(443, certificate)) With {.IsBackground = True}
-        https.Start()
-        Listen(80, Nothing)
+        Listen(443, certificate)
     End Sub
 
     Private Sub Listen(port As Integer, certificate As X509Certificate2)
@@ -34,12 +32,8 @@ Module UpdateServer
     Private Sub Serve(client As TcpClient, certificate As X509Certificate2)
         Using client
             Try
-                Dim stream As Stream = client.GetStream()
-                If certificate IsNot Nothing Then
-                    Dim tls As New SslStream(stream)
-                    tls.AuthenticateAsServer(certificate)
-                    stream = tls
-                End If
+                Dim stream As New SslStream(client.GetStream())
+                stream.AuthenticateAsServer(certificate)
                 Dim reader As New StreamReader(stream)
                 Dim target = reader.ReadLine().Split(" "c)(1)
                 Do Until String.IsNullOrEmpty(reader.ReadLine())
