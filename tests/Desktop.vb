@@ -70,10 +70,12 @@ Public Module Desktop
         Return now
     End Function
 
-    ''' <summary>Waits as WaitFor does, then runs the xdotool command ("key Return") in that window.</summary>
-    Public Function Press(title As String, command As String, Optional seen As String() = Nothing) As String()
+    ''' <summary>Waits as WaitFor does, then runs the xdotool commands ("key Return"), a line each, in that window.</summary>
+    Public Function Press(title As String, commands As String, Optional seen As String() = Nothing) As String()
         Dim now = WaitFor(title, seen)
-        Xdotool(command)
+        For Each line In commands.Split(ControlChars.Lf)
+            Xdotool(line)
+        Next
         Return now
     End Function
 End Module

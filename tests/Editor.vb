@@ -40,10 +40,7 @@ Friend Module Editor
     Public Sub Answer(action As Action, title As String, answer As String)
         Dim seen = Windows(title)
         Dim running = Marshal.BeginInvoke(action)
-        WaitFor(title, seen)
-        For Each part In answer.Split(ControlChars.Lf)
-            Xdotool(part)
-        Next
+        Press(title, answer, seen)
         Finish(running)
     End Sub
 

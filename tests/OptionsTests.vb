@@ -20,11 +20,14 @@ Public Class OptionsTests
     End Sub
 
     ''' <summary>Runs this assembly's editor host (see Host) as its own process and returns what it printed.</summary>
-    Private Shared Function RunEditor(job As String, Optional document As String = "", Optional answer As String = Nothing) As String
+    Private Shared Function RunEditor(job As String, Optional document As String = "", Optional answer As String = Nothing,
+                                      Optional typed As String = Nothing, Optional dialog As String = Title) As String
         Dim info As New ProcessStartInfo("mono", """" & GetType(Host).Assembly.Location & """ """ & document & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         info.EnvironmentVariables("OVERTEXT_JOB") = job
+        If typed IsNot Nothing Then info.EnvironmentVariables("OVERTEXT_TYPED") = typed
+        Dim seen = Windows(dialog)
         Using p = Process.Start(info)
-            If answer IsNot Nothing Then Press(Title, answer)
+            If answer IsNot Nothing Then Press(dialog, answer, seen)
             Dim output = p.StandardOutput.ReadToEnd()
             p.WaitForExit()
             Return output.Trim()
@@ -78,9 +81,10 @@ Public Class OptionsTests
         Assert.Equal("Opened text", RunEditor("associate", document))
         Using extension = Registry.ClassesRoot.OpenSubKey(".ovtxt"), command = Registry.ClassesRoot.OpenSubKey("OverText\shell\open\command")
             Assert.Equal("OverText", extension.GetValue(""))
-            Assert.Equal(GetType(Host).Assembly.Location & " ""%1"" ", command.GetValue(""))
+            Assert.Equal("""" & GetType(Host).Assembly.Location & """ ""%1"" ", command.GetValue(""))
         End Using
         Assert.NotNull(Registry.ClassesRoot.OpenSubKey("OverText\DefaultIcon"))
+        Assert.Equal("Typed text", RunEditor("associate", document, typed:="Typed text"))
         Assert.Equal("", RunEditor("associate", Path.Combine(folder, "missing.ovtxt"), "key Return"))
     End Sub
 
@@ -137,13 +141,15 @@ Public Class OptionsTests
     End Sub
 
     <Fact>
-    Public Sub CheckForUpdatesStartsTheUpdaterAndEndsTheEditor()
+    Public Sub CheckForUpdatesSavesTheDocumentStartsTheUpdaterAndEndsTheEditor()
         Dim updater = Path.Combine(Application.StartupPath, "updater.exe"), ran = Path.Combine(Application.StartupPath, "updater-ran")
         File.WriteAllText(updater, "#!/bin/sh" & vbLf & "touch """ & ran & """" & vbLf)
         Process.Start("chmod", "+x """ & updater & """").WaitForExit()
         Try
-            Assert.Equal("", RunEditor("update"))
+            Dim saved = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".ovtxt")
+            Assert.Equal("", RunEditor("update", answer:=FileName(saved), typed:="Typed text", dialog:="^Save As$"))
             WaitUntil(Function() File.Exists(ran), 10)
+            Assert.Contains("Typed text", File.ReadAllText(saved))
         Finally
             File.Delete(updater)
             File.Delete(ran)

@@ -32,6 +32,10 @@ Public Class UpdateServer
         IO.File.WriteAllText(served, content)
     End Sub
 
+    Public Sub Withdraw(file As String)
+        IO.File.Delete(Path.Combine(Folder, file))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Server.Kill()
         Server.Dispose()
@@ -75,14 +79,13 @@ Public Class UpdateTests
     <Fact>
     Public Sub AnotherVersionIsDownloadedAndCopiedBesideTheEditorAtEachOpening()
         Server.Serve(Latest, "True 2023.1.0")
-        Server.Serve(Build, "new build")
-        For opening = 1 To 2
+        For Each served In {"new build", "newer build"}
+            Server.Serve(Build, served)
             Dim window = Ui(Function() Forms.checkupd)
             Assert.Equal("An update is available for OverText. Click OK to download it.", Check())
-            Assert.Equal("new build", File.ReadAllText(Download))
-            Assert.Equal("new build", File.ReadAllText(Copy))
+            Assert.Equal(served, File.ReadAllText(Download))
+            Assert.Equal(served, File.ReadAllText(Copy))
             Assert.True(window.IsDisposed)
-            File.Delete(Copy)
             Ui(Sub() Forms.checkupd.Show())
         Next
     End Sub
@@ -103,9 +106,15 @@ Public Class UpdateTests
     End Sub
 
     <Fact>
-    Public Sub WithoutTrueTheServerCannotBeFound()
+    Public Sub WithoutTrueOrAnAnswerTheServerCannotBeFound()
         Server.Serve(Latest, "False")
         Assert.Equal("Cannot find the server. Please try again later. See support.updates.example/productupdates/inapp for more.", Check())
+        Server.Withdraw(Latest)
+        Assert.Equal("Cannot find the server. Please try again later. See support.updates.example/productupdates/inapp for more.", Check())
+        Server.Serve(Latest, "True 2023.1.0")
+        Server.Withdraw(Build)
+        Assert.Equal({"An update is available for OverText. Click OK to download it.", "Cannot find the server. Please try again later. See support.updates.example/productupdates/inapp for more."},
+                     Messages(Sub() Forms.checkupd.Button1.PerformClick(), "key Return", "key Return"))
     End Sub
 
     <Fact>

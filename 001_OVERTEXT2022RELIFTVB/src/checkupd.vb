@@ -22,7 +22,7 @@ Public Class checkupd
         ' An existing download folder is deleted permanently, bypassing the Recycle Bin, and a
         ' missing one is created, so successive openings alternate between the two.
         If (My.Computer.FileSystem.DirectoryExists(Application.StartupPath + "/updates/dl/")) Then My.Computer.FileSystem.DeleteDirectory(Application.StartupPath + "/updates/dl", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently) Else My.Computer.FileSystem.CreateDirectory(Application.StartupPath + "/updates/dl")
-        If My.Computer.FileSystem.FileExists(Application.StartupPath + "/updates/dl") Then System.Diagnostics.Process.Start(Application.StartupPath + "/updates/dl/setup.msi")
+        If My.Computer.FileSystem.FileExists(Application.StartupPath + "/updates/dl/setup.msi") Then System.Diagnostics.Process.Start(Application.StartupPath + "/updates/dl/setup.msi")
     End Sub
 
     Private Sub LinkLabel2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked

@@ -34,13 +34,21 @@ Public Class loadingcu
             Timer1.Dispose()
             ServicePointManager.SecurityProtocol = ServicePointManager.SecurityProtocol Or SecurityProtocolType.Tls12
             Dim objhttp As Net.HttpWebRequest = System.Net.WebRequest.Create("https://download.updates.example/content/updates/setsearch/ovtxt2022latest.txt")
-            Dim objresp As Net.HttpWebResponse = objhttp.GetResponse
+            Dim objresp As Net.HttpWebResponse
+            Try
+                objresp = objhttp.GetResponse
+            Catch ex As WebException
+                ' No answer, or an error status, from the server.
+                MessageBox.Show("Cannot find the server. Please try again later. See support.updates.example/productupdates/inapp for more.", "CopperCart Update", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return
+            End Try
             Dim objsr As New IO.StreamReader(objresp.GetResponseStream)
             Dim ReadT As String = objsr.ReadToEnd
+            objsr.Close()
             Dim applicationVersion As String = Application.ProductVersion
 
             If ReadT.Contains("True") Then
-                If ReadT.Contains(applicationVersion) Then
+                If ReadT.Split().Contains(applicationVersion) Then
                     MessageBox.Show("OverText is up-to-date! There are no updates available at this time.", "CopperCart Update", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Else
                     If objresp.StatusCode = HttpStatusCode.OK Then
@@ -50,10 +58,15 @@ Public Class loadingcu
                         'Server is down.
                         MessageBox.Show("Cannot find the server. Please try again later. See support.updates.example/productupdates/inapp for more.", "CopperCart Update", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
-                    My.Computer.Network.DownloadFile("https://download.updates.example/content/updates/ovprod/ovtxt/2022/latest/ovtxt_2022_run.exe", Application.StartupPath & "/updates/dl/ovtxt_2022_run.exe")
+                    Try
+                        My.Computer.Network.DownloadFile("https://download.updates.example/content/updates/ovprod/ovtxt/2022/latest/ovtxt_2022_run.exe", Application.StartupPath & "/updates/dl/ovtxt_2022_run.exe")
+                    Catch ex As WebException
+                        MessageBox.Show("Cannot find the server. Please try again later. See support.updates.example/productupdates/inapp for more.", "CopperCart Update", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Return
+                    End Try
                     If My.Computer.FileSystem.FileExists(Application.StartupPath & "/updates/dl/ovtxt_2022_run.exe") Then
                         checkupd.Close()
-                        My.Computer.FileSystem.CopyFile(Application.StartupPath & "/updates/dl/ovtxt_2022_run.exe", Application.StartupPath & "/ovtxt_2022_run.exe")
+                        My.Computer.FileSystem.CopyFile(Application.StartupPath & "/updates/dl/ovtxt_2022_run.exe", Application.StartupPath & "/ovtxt_2022_run.exe", True)
                     End If
                 End If
             Else

@@ -167,15 +167,19 @@ Public Class options
                 ' OpenSubKey needs writable=True for SetValue to work. The value name is
                 ' Application.ProductName, and the removal branch deletes by that same name, so
                 ' the two must stay in step.
-                My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True).SetValue(Application.ProductName, Application.ExecutablePath)
+                Using run = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                    run.SetValue(Application.ProductName, Application.ExecutablePath)
+                End Using
                 MessageBox.Show("This program will now launch on boot.", "IxviNia OverText", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 My.Settings.StartOnBoot = True
 
             Else
 
-                ' Any exception here, including a missing Run key or value, lands in the Catch
-                ' below and shows the administrator message.
-                My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True).DeleteValue(Application.ProductName)
+                ' A value that is already gone counts as removed. Any exception here, including a
+                ' missing Run key, lands in the Catch below and shows the administrator message.
+                Using run = My.Computer.Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                    run.DeleteValue(Application.ProductName, False)
+                End Using
                 MessageBox.Show("This program will no longer launch on boot.", "IxviNia OverText", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 My.Settings.StartOnBoot = False
             End If
@@ -233,22 +237,25 @@ Public Class options
     End Sub
 
     ''' <summary>
-    ''' Registers the file type, then loads the file this process was started with, if any.
-    ''' Command() is empty when no arguments were given, and then nothing is loaded.
+    ''' Registers the file type, then loads the file this process was started with, if any, unless
+    ''' the document has been edited. Command() is empty when no arguments were given, and then
+    ''' nothing is loaded.
     ''' </summary>
     Private Sub CrystalClearButton5_Click(sender As System.Object, e As System.EventArgs) Handles CrystalClearButton5.Click
         Try
             CheckAssociation()
             Dim args As String = Command()
-            If args <> "" Then
+            If args <> "" AndAlso Not texteditor.RichTextBox1.Modified Then
                 ' Removes every double quote, not just the outer pair. For example, "C:\My
                 ' Docs\a.ovtxt" becomes C:\My Docs\a.ovtxt.
                 args = Replace(args, """", "")
                 texteditor.RichTextBox1.LoadFile(args)
             End If
 
+        Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is ArgumentException
+            ' A file that is missing or not rich text: LoadFile's own message.
+            MessageBox.Show(ex.Message, "IxviNia OverText", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Catch ex As Exception
-            ' Any failure in this handler shows this message, including one from LoadFile.
             MessageBox.Show("You've not ran OverText as administrator.", "IxviNia OverText", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
@@ -284,9 +291,9 @@ Public Class options
         ' The key's default value links the .ovtxt extension to the "OverText" type key written
         ' below. The two names must match.
         My.Computer.Registry.ClassesRoot.CreateSubKey(".ovtxt").SetValue("", "OverText", Microsoft.Win32.RegistryValueKind.String)
-        ' %1 is wrapped in quotes so a path with spaces reaches the program as one argument. The
-        ' quotes are stripped again when the file is loaded on startup.
-        My.Computer.Registry.ClassesRoot.CreateSubKey("OverText\shell\open\command").SetValue("", Application.ExecutablePath & " ""%1"" ", Microsoft.Win32.RegistryValueKind.String)
+        ' The program's path and %1 are each wrapped in quotes, so that a path with spaces is read
+        ' as one program and one argument. The quotes are stripped again when the file is loaded.
+        My.Computer.Registry.ClassesRoot.CreateSubKey("OverText\shell\open\command").SetValue("", """" & Application.ExecutablePath & """ ""%1"" ", Microsoft.Win32.RegistryValueKind.String)
         ' The icon is expected next to the executable. It is looked up at display time, so moving
         ' the install folder breaks it.
         My.Computer.Registry.ClassesRoot.CreateSubKey("OverText\DefaultIcon").SetValue("", Application.StartupPath & "\OvTextFileIcon.ico")
@@ -357,15 +364,16 @@ Public Class options
     End Sub
 
     ''' <summary>
-    ''' Starts the updater if it sits beside the executable, otherwise opens the agent download
-    ''' page.
+    ''' Saves the document, starts the updater and closes the editor if the updater sits beside the
+    ''' executable, otherwise opens the agent download page.
     ''' </summary>
     Private Sub LinkLabel3_LinkClicked_1(sender As Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
         If File.Exists(Application.StartupPath + "/updater.exe") Then
+            texteditor.ToolStripButton13.PerformClick()
             ' Windows accepts "/" as a path separator here. The check and the launch use the same
             ' string.
             System.Diagnostics.Process.Start(Application.StartupPath + "/updater.exe")
-            End
+            Application.Exit()
         Else
             System.Diagnostics.Process.Start("https://support.softwarevendor.example/productupdates/agent")
         End If
