@@ -21,7 +21,7 @@ Public Class UninstallerTests
         File.WriteAllText(Path.Combine(ProgramFolder(home), "OverText.exe"), "program")
         File.WriteAllText(Path.Combine(ProgramFolder(home), "addins", "addin.dll"), "addin")
         File.WriteAllText(Path.Combine(home, "Desktop", "IxviNia OverText 2022.lnk"), "shortcut")
-        Registry.LocalMachine.CreateSubKey(UninstallKey).Close()
+        Registry.LocalMachine.CreateSubKey(UninstallKey & "\Repair").Close()
         Using rtf = Registry.ClassesRoot.CreateSubKey(".rtf")
             rtf.SetValue("", "OverTextDocumentRTF")
         End Using
@@ -62,11 +62,12 @@ Public Class UninstallerTests
     End Sub
 
     <Fact>
-    Public Sub Uninstaller004WithNothingInstalledShowsErrorAndEnds()
-        Uninstalled()
-        Dim home = NewHome()
+    Public Sub Uninstaller004WithoutTheProgramFolderStillRemovesTheRest()
+        Dim home = Installed()
+        Directory.Delete(ProgramFolder(home), True)
         Uninstall("004", home)
-        Assert.False(Directory.Exists(ProgramFolder(home)))
+        Assert.False(Exists(Registry.LocalMachine, UninstallKey))
+        Assert.False(File.Exists(Path.Combine(home, "Desktop", "IxviNia OverText 2022.lnk")))
     End Sub
 
     <Theory>

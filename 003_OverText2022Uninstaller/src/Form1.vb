@@ -37,9 +37,6 @@ Public Class Form1
                     Else
                         StatusTextBox.Text = "Removed " & file.ToString
                     End If
-                    ' Each step overwrites the flag rather than adding to it, so it holds the
-                    ' outcome of the last step that set it.
-                    HasUninstallationFailed = False
                 Catch
                     StatusTextBox.AppendText(System.Environment.NewLine + "Error while removing " & file.ToString)
                     HasUninstallationFailed = True
@@ -65,7 +62,6 @@ Public Class Form1
             Else
                 StatusTextBox.Text = "Removed the main program directory."
             End If
-            HasUninstallationFailed = False
         Catch ex As Exception
             If StatusTextBox.Text <> "" Then
                 StatusTextBox.AppendText(System.Environment.NewLine & "Error while removing the main program directory.")
@@ -86,15 +82,19 @@ Public Class Form1
                 HasUninstallationFailed = True
             End If
         Else
-            ' This key is removed with DeleteSubKey, which throws if it has subkeys. That
-            ' exception is not caught here and ends the handler.
-            My.Computer.Registry.LocalMachine.DeleteSubKey("Software\Microsoft\Windows\CurrentVersion\Uninstall\OverText2022")
-            If StatusTextBox.Text <> "" Then
-                StatusTextBox.AppendText(System.Environment.NewLine & "Removed the subkey Uninstall\OverText2022")
-            Else
-                StatusTextBox.Text = "Removed the subkey Uninstall\OverText2022"
-            End If
-            HasUninstallationFailed = False
+            ' Each registry step that fails, for want of administrator rights, is logged and the
+            ' next step still runs.
+            Try
+                My.Computer.Registry.LocalMachine.DeleteSubKeyTree("Software\Microsoft\Windows\CurrentVersion\Uninstall\OverText2022")
+                If StatusTextBox.Text <> "" Then
+                    StatusTextBox.AppendText(System.Environment.NewLine & "Removed the subkey Uninstall\OverText2022")
+                Else
+                    StatusTextBox.Text = "Removed the subkey Uninstall\OverText2022"
+                End If
+            Catch
+                StatusTextBox.AppendText(System.Environment.NewLine & "Error while removing the subkey Uninstall\OverText2022")
+                HasUninstallationFailed = True
+            End Try
         End If
         If My.Computer.Registry.ClassesRoot.OpenSubKey(".ovtxt") Is Nothing Then
             If StatusTextBox.Text <> "" Then
@@ -105,7 +105,12 @@ Public Class Form1
                 HasUninstallationFailed = True
             End If
         Else
-            My.Computer.Registry.ClassesRoot.DeleteSubKey(".ovtxt")
+            Try
+                My.Computer.Registry.ClassesRoot.DeleteSubKeyTree(".ovtxt")
+            Catch
+                StatusTextBox.AppendText(System.Environment.NewLine & "Error while removing the .ovtxt subkey.")
+                HasUninstallationFailed = True
+            End Try
         End If
         If My.Computer.Registry.ClassesRoot.OpenSubKey(".rtf") Is Nothing Then
             If StatusTextBox.Text <> "" Then
@@ -118,8 +123,14 @@ Public Class Form1
         Else
             ' CreateSubKey opens the existing key writable. Setting the unnamed default value to
             ' "rtffile" hands .rtf files back to the default handler.
-            Dim key = My.Computer.Registry.ClassesRoot.CreateSubKey(".rtf")
-            key.SetValue("", "rtffile", Microsoft.Win32.RegistryValueKind.String)
+            Try
+                Dim key = My.Computer.Registry.ClassesRoot.CreateSubKey(".rtf")
+                key.SetValue("", "rtffile", Microsoft.Win32.RegistryValueKind.String)
+                key.Close()
+            Catch
+                StatusTextBox.AppendText(System.Environment.NewLine & "Error while restoring the .rtf subkey.")
+                HasUninstallationFailed = True
+            End Try
         End If
         If My.Computer.Registry.ClassesRoot.OpenSubKey("OverTextDocumentRTF") Is Nothing Then
             If StatusTextBox.Text <> "" Then
@@ -132,7 +143,12 @@ Public Class Form1
         Else
             ' DeleteSubKeyTree is used because the class key has subkeys of its own, and
             ' DeleteSubKey throws on a key with subkeys.
-            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("OverTextDocumentRTF")
+            Try
+                My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("OverTextDocumentRTF")
+            Catch
+                StatusTextBox.AppendText(System.Environment.NewLine & "Error while removing the OverTextDocumentRTF subkey.")
+                HasUninstallationFailed = True
+            End Try
         End If
         If My.Computer.Registry.ClassesRoot.OpenSubKey("OverTextDocument") Is Nothing Then
             If StatusTextBox.Text <> "" Then
@@ -143,7 +159,12 @@ Public Class Form1
                 HasUninstallationFailed = True
             End If
         Else
-            My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("OverTextDocument")
+            Try
+                My.Computer.Registry.ClassesRoot.DeleteSubKeyTree("OverTextDocument")
+            Catch
+                StatusTextBox.AppendText(System.Environment.NewLine & "Error while removing the OverTextDocument subkey.")
+                HasUninstallationFailed = True
+            End Try
         End If
         If System.IO.File.Exists(DesktopDir & "/IxviNia OverText 2022.lnk") = True Then
             IO.File.Delete(DesktopDir & "/IxviNia OverText 2022.lnk")
@@ -163,7 +184,11 @@ Public Class Form1
         End If
         UninstallProgressBar.Value = 100
         ' After OK, the End statement terminates the application at once.
-        MessageBox.Show("Setup has finished uninstalling IxviNia OverText 2022 from your computer.", "IxviNia OverText 2022 Setup", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        If HasUninstallationFailed Then
+            MessageBox.Show("Setup has finished, but could not remove all of IxviNia OverText 2022 from your computer. See the list in the Setup window.", "IxviNia OverText 2022 Setup", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        Else
+            MessageBox.Show("Setup has finished uninstalling IxviNia OverText 2022 from your computer.", "IxviNia OverText 2022 Setup", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
         End
 End Sub
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click

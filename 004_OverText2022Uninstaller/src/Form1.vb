@@ -10,12 +10,12 @@ Public Class Form1
             Dim desktop As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
             Dim sm As String = Environment.GetFolderPath(Environment.SpecialFolder.StartMenu)
 
-            ' Throws if the folder is missing; every later step is then skipped and the catch
-            ' reports the product as already uninstalled.
-            My.Computer.FileSystem.DeleteDirectory(adp & "/IxviNia.com/IxviNia OverText 2022/", FileIO.DeleteDirectoryOption.DeleteAllContents)
-            ' Throws if the key is missing or has subkeys, or without write access to
-            ' LocalMachine, after the folder is already deleted.
-            My.Computer.Registry.LocalMachine.DeleteSubKey("Software" & "\" & "Microsoft" & "\" & "Windows" & "\" & "CurrentVersion" & "\" & "Uninstall" & "\" & "OverText2022")
+            ' A missing folder or key is skipped, so the later steps still run.
+            If Directory.Exists(adp & "/IxviNia.com/IxviNia OverText 2022/") Then
+                My.Computer.FileSystem.DeleteDirectory(adp & "/IxviNia.com/IxviNia OverText 2022/", FileIO.DeleteDirectoryOption.DeleteAllContents)
+            End If
+            ' Throws without write access to LocalMachine, after the folder is already deleted.
+            My.Computer.Registry.LocalMachine.DeleteSubKeyTree("Software" & "\" & "Microsoft" & "\" & "Windows" & "\" & "CurrentVersion" & "\" & "Uninstall" & "\" & "OverText2022", False)
             ' Missing shortcuts are skipped, not errors.
             If File.Exists(desktop & "/IxviNia OverText 2022" & ".lnk") Then
                 File.Delete(desktop & "/IxviNia OverText 2022" & ".lnk")
@@ -26,7 +26,7 @@ Public Class Form1
             MessageBox.Show("IxviNia OverText 2022 has successfully been uninstalled.", "IxviNia OverText 2022 Setup", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End
         Catch ex As Exception
-            MessageBox.Show("IxviNia OverText 2022 has already been uninstalled. If not, reinstall it and try again. Error code : 112", "IxviNia OverText 2022 Setup", MessageBoxButtons.OK, MessageBoxIcon.Stop)
+            MessageBox.Show("IxviNia OverText 2022 could not be uninstalled: " & ex.Message & " Error code : 112", "IxviNia OverText 2022 Setup", MessageBoxButtons.OK, MessageBoxIcon.Stop)
             End
         End Try
     End Sub
