@@ -1,5 +1,4 @@
 Imports System.Net
-Imports System.IO
 Public Class loadingcu
 
     Private Sub loadingcu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
