@@ -1,5 +1,3 @@
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement
-
 Public Class Form1
     Dim HasUninstallationFailed As Boolean = False
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
