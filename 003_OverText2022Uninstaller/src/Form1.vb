@@ -11,7 +11,7 @@ Public Class Form1
         StatusTextBox.Text = ""
         Dim AppdataDir = System.Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
         Dim DesktopDir = System.Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
-        Dim StartMenDir = System.Environment.GetFolderPath(Environment.SpecialFolder.StartMenu)
+        Dim StartMenuDir = System.Environment.GetFolderPath(Environment.SpecialFolder.StartMenu)
         ' The trailing separator lets file names be appended directly when each file is deleted.
         Dim AppdataBuildDir = AppdataDir & "/IxviNia.com/IxviNia OverText 2022/"
         UninstallProgressBar.Value = 5
@@ -172,15 +172,15 @@ Public Class Form1
                 StatusTextBox.Text = "Removed the shortcut on the Desktop."
             End If
         End If
-        If System.IO.File.Exists(StartMenDir & "/IxviNia OverText 2022.lnk") = True Then
-            IO.File.Delete(StartMenDir & "/IxviNia OverText 2022.lnk")
+        If System.IO.File.Exists(StartMenuDir & "/IxviNia OverText 2022.lnk") = True Then
+            IO.File.Delete(StartMenuDir & "/IxviNia OverText 2022.lnk")
             If StatusTextBox.Text <> "" Then
                 StatusTextBox.AppendText(System.Environment.NewLine & "Removed the shortcut in the Start Menu.")
             Else
                 StatusTextBox.Text = "Removed the shortcut in the Start Menu."
             End If
         End If
-        UninstallProgressBar.Value = 100
+        UninstallProgressBar.Value = UninstallProgressBar.Maximum
         ' After OK, the End statement terminates the application at once.
         If HasUninstallationFailed Then
             MessageBox.Show("Setup has finished, but could not remove all of IxviNia OverText 2022 from your computer. See the list in the Setup window.", "IxviNia OverText 2022 Setup", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -188,7 +188,7 @@ Public Class Form1
             MessageBox.Show("Setup has finished uninstalling IxviNia OverText 2022 from your computer.", "IxviNia OverText 2022 Setup", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
         End
-End Sub
+    End Sub
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         End
     End Sub
